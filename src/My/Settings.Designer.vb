@@ -50,9 +50,9 @@ Namespace My
     Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-        Friend ReadOnly Property Settings() As Global.EarTraining.My.MySettings
+        Friend ReadOnly Property Settings() As Global.EarTraining.Settings
             Get
-                Return Global.EarTraining.My.MySettings.Default
+                Return Global.EarTraining.Settings.Default
             End Get
         End Property
     End Module
