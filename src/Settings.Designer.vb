@@ -109,7 +109,7 @@ Friend NotInheritable Class Settings
 
     <Global.System.Configuration.UserScopedSettingAttribute(), _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-     Global.System.Configuration.DefaultSettingValueAttribute("84")> _
+     Global.System.Configuration.DefaultSettingValueAttribute("72")> _
     Public Property R2() As Integer
         Get
             Return CType(Me("R2"), Integer)
