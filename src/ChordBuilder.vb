@@ -118,7 +118,7 @@ Public Class ChordBuilder
     End Sub
     Public Sub diminished7(Root As Integer)
         BuildChord(Root, {3, 3, 3})
-        msg = msgDim
+        msg = msgDim7
     End Sub
 #End Region
 End Class
