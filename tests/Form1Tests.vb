@@ -71,4 +71,10 @@ Public Class Form1Tests
         Assert.That(Dialog.lRoot.Text, [Does].EndWith("(C, Octave 5):"))
     End Sub
 
+    <Test>
+    Public Sub HelpPageLiesBesideTheProgram()
+        Dim folder = System.IO.Path.GetDirectoryName(GetType(EarTraining.Form1).Assembly.Location)
+        Assert.That(System.IO.Path.Combine(folder, "ET1Help.htm"), [Does].Exist)
+    End Sub
+
 End Class
