@@ -32,6 +32,15 @@ Public Class ChordBuilderTests
     End Sub
 
     <Test>
+    Public Sub EachNoteNameMapsToTheOctaveOfMiddleC()
+        For i = 0 To 11
+            Chord.ClearNotes()
+            EarTraining.Utilities.BuildNote(EarTraining.Messages.Scale(i))
+            Assert.That(Chord.Notes, [Is].EqualTo({60 + i}))
+        Next
+    End Sub
+
+    <Test>
     Public Sub EachIntervalIsBuiltAndNamedWithItsSemitones()
         For Each interval In Intervals
             Chord.ClearNotes()
