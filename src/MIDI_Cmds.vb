@@ -1,16 +1,16 @@
 Imports System.Runtime.InteropServices
 Module MIDI_CMDS
     <DllImport("winmm.dll", SetLastError:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, EntryPoint:="midiOutOpen", ExactSpelling:=True, CallingConvention:=CallingConvention.StdCall)> _
-    Public Function midiOutOpen(ByRef lphMidiOut As Integer, ByVal uDeviceID As Integer, ByVal dwCallback As Integer, ByVal dwInstance As Integer, ByVal dwFlags As Integer) As Integer
+    Public Function midiOutOpen(ByRef lphMidiOut As IntPtr, ByVal uDeviceID As Integer, ByVal dwCallback As Integer, ByVal dwInstance As Integer, ByVal dwFlags As Integer) As Integer
     End Function
     <DllImport("winmm.dll", SetLastError:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, EntryPoint:="midiOutShortMsg", ExactSpelling:=True, CallingConvention:=CallingConvention.StdCall)> _
-    Public Function midiOutShortMsg(ByVal hMidiOut As Integer, ByVal dwMsg As Integer) As Integer
+    Public Function midiOutShortMsg(ByVal hMidiOut As IntPtr, ByVal dwMsg As Integer) As Integer
     End Function
     <DllImport("winmm.dll", SetLastError:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, EntryPoint:="midiOutClose", ExactSpelling:=True, CallingConvention:=CallingConvention.StdCall)> _
-    Public Function midiOutClose(ByVal hMidiOut As Integer) As Integer
+    Public Function midiOutClose(ByVal hMidiOut As IntPtr) As Integer
     End Function
 
-    Private handleMidiOut As Long, ret As Integer, Note As Integer
+    Private handleMidiOut As IntPtr, ret As Integer, Note As Integer
     ''' <summary>
     ''' Sending note-off first restarts a note that is already sounding.
     ''' </summary>
