@@ -131,21 +131,21 @@ Public Class Form1
     End Sub
 
     Private Sub btnNewSound_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSound.Click
-        Dim rligns As Object
+        Dim itemIndex As Object
         msgAnswer = ""
         txtAnswer.Text = msgAnswer
         chord.ClearNotes()
         If RadioButton4.Checked Then
-            rligns = RandInt(0, lstItems.Items.Count - 1)
+            itemIndex = RandInt(0, lstItems.Items.Count - 1)
             BuildNote(RandInt(r1, r2))
             msgAnswer = chord.msg & chord.msgBO
         ElseIf RadioButton5.Checked Then
-            rligns = RandInt(0, lstItems.Items.Count - 1)
-            BuildInterval(RandInt(r1, r2), lstItems.Items(rligns))
+            itemIndex = RandInt(0, lstItems.Items.Count - 1)
+            BuildInterval(RandInt(r1, r2), lstItems.Items(itemIndex))
             msgAnswer = chord.msg & chord.msgBO
         ElseIf RadioButton6.Checked Then
-            rligns = RandInt(0, lstItems.Items.Count - 1)
-            BuildChord(RandInt(r1, r2), lstItems.Items(rligns))
+            itemIndex = RandInt(0, lstItems.Items.Count - 1)
+            BuildChord(RandInt(r1, r2), lstItems.Items(itemIndex))
             msgAnswer = chord.msg & chord.msgBO
         End If
         btnPlay.Focus()
