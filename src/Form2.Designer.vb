@@ -24,7 +24,7 @@ Partial Class Form2
     Private Sub InitializeComponent()
         Me.nudDelay = New System.Windows.Forms.NumericUpDown()
         Me.lDelay = New System.Windows.Forms.Label()
-        Me.lNoteDurationj = New System.Windows.Forms.Label()
+        Me.lNoteDuration = New System.Windows.Forms.Label()
         Me.nudNoteDuration = New System.Windows.Forms.NumericUpDown()
         Me.lRoot1 = New System.Windows.Forms.Label()
         Me.nudRoot1 = New System.Windows.Forms.NumericUpDown()
@@ -73,15 +73,15 @@ Partial Class Form2
         Me.lDelay.TabIndex = 0
         Me.lDelay.Text = "Delay between notes (sec): "
         '
-        'lNoteDurationj
+        'lNoteDuration
         '
-        Me.lNoteDurationj.AutoSize = True
-        Me.lNoteDurationj.Enabled = False
-        Me.lNoteDurationj.Location = New System.Drawing.Point(16, 50)
-        Me.lNoteDurationj.Name = "lNoteDurationj"
-        Me.lNoteDurationj.Size = New System.Drawing.Size(103, 13)
-        Me.lNoteDurationj.TabIndex = 2
-        Me.lNoteDurationj.Text = "Note duration (sec): "
+        Me.lNoteDuration.AutoSize = True
+        Me.lNoteDuration.Enabled = False
+        Me.lNoteDuration.Location = New System.Drawing.Point(16, 50)
+        Me.lNoteDuration.Name = "lNoteDuration"
+        Me.lNoteDuration.Size = New System.Drawing.Size(103, 13)
+        Me.lNoteDuration.TabIndex = 2
+        Me.lNoteDuration.Text = "Note duration (sec): "
         '
         'nudNoteDuration
         '
@@ -248,7 +248,7 @@ Partial Class Form2
         Me.Controls.Add(Me.nudRoot1)
         Me.Controls.Add(Me.lRoot1)
         Me.Controls.Add(Me.nudNoteDuration)
-        Me.Controls.Add(Me.lNoteDurationj)
+        Me.Controls.Add(Me.lNoteDuration)
         Me.Controls.Add(Me.lDelay)
         Me.Controls.Add(Me.nudDelay)
         Me.ForeColor = System.Drawing.SystemColors.WindowText
@@ -269,7 +269,7 @@ Partial Class Form2
 
     Friend WithEvents nudDelay As NumericUpDown
     Friend WithEvents lDelay As Label
-    Friend WithEvents lNoteDurationj As Label
+    Friend WithEvents lNoteDuration As Label
     Friend WithEvents nudNoteDuration As NumericUpDown
     Friend WithEvents lRoot1 As Label
     Friend WithEvents nudRoot1 As NumericUpDown

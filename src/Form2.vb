@@ -25,7 +25,7 @@ Public Class Form2
         lDelay.Text = msgDelay + nudDelay.Value.ToString + " sec:"
         ' ValueChanged fires only when a value actually changes, so the labels are written here
         ' even if it never fired.
-        lNoteDurationj.Text = msgNoteDuration + nudNoteDuration.Value.ToString + " sec:"
+        lNoteDuration.Text = msgNoteDuration + nudNoteDuration.Value.ToString + " sec:"
         lPatch.Text = msgPatch + nudPatch.Value.ToString + ":"
         lVelocity.Text = msgVelocity + nudVelocity.Value.ToString + ":"
         lChannel.Text = msgChannel + nudChannel.Value.ToString + ":"
@@ -99,7 +99,7 @@ Public Class Form2
     End Sub
 
     Private Sub nudNoteDuration_ValueChanged(sender As Object, e As EventArgs) Handles nudNoteDuration.ValueChanged
-        lNoteDurationj.Text = msgNoteDuration + nudNoteDuration.Value.ToString + " sec:"
+        lNoteDuration.Text = msgNoteDuration + nudNoteDuration.Value.ToString + " sec:"
     End Sub
 
     Private Sub nudPatch_ValueChanged(sender As Object, e As EventArgs) Handles nudPatch.ValueChanged
