@@ -74,7 +74,7 @@ Public Class Form2
     ''' <summary>
     ''' Nothing is copied to Settings here, so every change made in the dialog is discarded.
     ''' </summary>
-    Private Sub lCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         ' Close form.
         Dispose()
     End Sub
